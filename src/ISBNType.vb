@@ -1,0 +1,7 @@
+''' <summary>
+''' Ten-digit and thirteen-digit forms of the book number.
+''' </summary>
+Public Enum ISBNType
+    ISBN10
+    ISBN13
+End Enum
