@@ -1,0 +1,58 @@
+Imports System.Linq
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Opens the main window as My.Application does, on stored default settings, and closes it after
+''' the test.
+''' </summary>
+Public MustInherit Class MainFormTest
+    Implements IDisposable
+
+    Protected ReadOnly Form As Form1
+
+    Protected Sub New()
+        ' TxtParser reads Groupnumbers.txt beside the running exe, which here is the test host.
+        Dim groups As String = IO.Path.Combine(Application.StartupPath, "Groupnumbers.txt")
+        If Not IO.File.Exists(groups) Then IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Groupnumbers.txt"), groups)
+        ISBN_Nummer_Projekt.My.Settings.Reset()
+        Form = ISBN_Nummer_Projekt.My.MyProject.Forms.Form1
+        Form.Show()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' Runs the action; the first modal window it opens is handed to answer, which closes it.
+    ''' Returns the caption and text that window showed, or Nothing when none opened.
+    ''' </summary>
+    Protected Shared Function OnDialog(ByVal action As Action, ByVal answer As Action(Of Form)) As String
+        Dim shown As String = Nothing
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               Dim dialog As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal)
+                               If dialog Is Nothing Then Return
+                               t.Stop()
+                               Dim text = dialog.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                               shown = dialog.Text & ": " & If(text Is Nothing, "", text.GetValue(dialog).ToString)
+                               answer(dialog)
+                           End Sub
+        t.Start()
+        action()
+        t.Stop()
+        Return shown
+    End Function
+
+    ''' <summary>
+    ''' Runs the action and answers the message box it shows; returns what the box said.
+    ''' </summary>
+    Protected Shared Function Says(ByVal action As Action, Optional ByVal result As DialogResult = DialogResult.OK) As String
+        Return OnDialog(action, Sub(f) f.DialogResult = result)
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ISBN_Nummer_Projekt.My.Settings.Vor_Beenden_Nachfragen = False
+        Form.Close()
+        Form.Dispose()
+    End Sub
+
+End Class
