@@ -15,6 +15,8 @@ Public MustInherit Class MainFormTest
         ' TxtParser reads Groupnumbers.txt beside the running exe, which here is the test host.
         Dim groups As String = IO.Path.Combine(Application.StartupPath, "Groupnumbers.txt")
         If Not IO.File.Exists(groups) Then IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Groupnumbers.txt"), groups)
+        ' Mono's Reset stores the defaults only of values already loaded, so they are loaded first.
+        Dim loaded As String = ISBN_Nummer_Projekt.My.Settings.StandardPfad
         ISBN_Nummer_Projekt.My.Settings.Reset()
         Form = ISBN_Nummer_Projekt.My.MyProject.Forms.Form1
         Form.Show()
