@@ -111,7 +111,7 @@ Public Class Form1
         If ParsedString.Length = 10 Then
             Dim cd As String = CalcCheckDigit10(ParsedString)
             Dim Typ As String = ISBNType.ISBN10.ToString
-            If ParsedString(9) = cd Then
+            If ParsedString(9).ToString.ToLower() = cd Then
                 MsgBox(Typ & " " & IsbnString & " ist gültig (Prüfziffer: " & cd & " korrekt.)")
             Else
                 MsgBox(Typ & " " & IsbnString & " ist ungültig (erwartete Prüfziffer: " & cd & " stimmt nicht mit der Eingabe überein.)")
@@ -437,10 +437,12 @@ Public Class Form1
     End Sub
 
     Private Sub myIsbnBox_OnEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles myIsbnBox.OnEnterPressed
-        ' Enter clears the number but keeps the group number.
-        Dim GruppenNr As String = myIsbnBox.GrNrTextBox.Text
-        myIsbnBox.Clear()
-        myIsbnBox.GrNrTextBox.Text = GruppenNr
+        ' While its menu item is checked, Enter clears the number but keeps the group number.
+        If EnterTasteLöschtAlteNummerToolStripMenuItem.Checked Then
+            Dim GruppenNr As String = myIsbnBox.GrNrTextBox.Text
+            myIsbnBox.Clear()
+            myIsbnBox.GrNrTextBox.Text = GruppenNr
+        End If
     End Sub
 
     Private Sub ÜberToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UeberToolStripMenuItem.Click
@@ -672,6 +674,7 @@ Public Class Form1
         LoadSettings()
     End Sub
     Private Sub WährendDerEingabePrüfenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WährendDerEingabePrüfenToolStripMenuItem.CheckedChanged
+        myIsbnBox.AutoCheck = WährendDerEingabePrüfenToolStripMenuItem.Checked
         If Me.Created Then
             My.Settings.Pruefung_waehrend_Eingabe = WährendDerEingabePrüfenToolStripMenuItem.Checked
         End If

@@ -434,14 +434,16 @@ Public Class ISBNBox
             End Select
         End If
 
-        Try
-            ' The ISBN constructor may throw on malformed input. The message box reports it
-            ' instead of letting it propagate.
-            Dim myISBN As New ISBN(Me.MomentaryISBN, Me.Type, False)
-            ToggleCheckDigitBox(myISBN.IsValid)
-        Catch ex As Exception
-            MsgBox(ex.Message + ": " + MomentaryISBN & " : ", , "Fehler bei der Verarbeitung der Nummer:")
-        End Try
+        If AutoCheck Then
+            Try
+                ' The ISBN constructor may throw on malformed input. The message box reports it
+                ' instead of letting it propagate.
+                Dim myISBN As New ISBN(Me.MomentaryISBN, Me.Type, False)
+                ToggleCheckDigitBox(myISBN.IsValid)
+            Catch ex As Exception
+                MsgBox(ex.Message + ": " + MomentaryISBN & " : ", , "Fehler bei der Verarbeitung der Nummer:")
+            End Try
+        End If
     End Sub
 
     Private Sub ToggleCheckDigitBox(ByVal Valid As Boolean)

@@ -2,9 +2,13 @@ Public Class OptionsDialog
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         ' Settings speichern
         Try
-            ' The path box has no change handler, so its text is copied here. All other choices
-            ' are already in My.Settings from their handlers.
+            ' The path box and the three boxes of the fixed fields have no change handler, so
+            ' their text is copied here. All other choices are already in My.Settings from their
+            ' handlers.
             My.Settings.StandardPfad = pathTextBox.Text
+            My.Settings.Standard_Prefix = TextBox1.Text
+            My.Settings.Standard_Gruppennummer = TextBox2.Text
+            My.Settings.Standard_Verlagsnummer = TextBox3.Text
 
             My.Settings.Save()
         Catch ex As Exception

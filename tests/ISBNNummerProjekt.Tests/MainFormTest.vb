@@ -51,6 +51,22 @@ Public MustInherit Class MainFormTest
         Return OnDialog(action, Sub(f) f.DialogResult = result)
     End Function
 
+    ''' <summary>
+    ''' Raises a control's event as the user's action does, through its protected On... method.
+    ''' </summary>
+    Protected Shared Sub Raise(ByVal target As Control, ByVal onEvent As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(onEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {e})
+    End Sub
+
+    ''' <summary>
+    ''' Types a number into the ISBN box, field by field from the publisher on.
+    ''' </summary>
+    Protected Sub Type(ByVal publisher As String, ByVal title As String, Optional ByVal checkDigit As String = Nothing)
+        If checkDigit IsNot Nothing Then Form.myIsbnBox.CheckTextBox.Text = checkDigit
+        Form.myIsbnBox.PubNrTextBox.Text = publisher
+        Form.myIsbnBox.TtlTextBox.Text = title
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         ISBN_Nummer_Projekt.My.Settings.Vor_Beenden_Nachfragen = False
         Form.Close()
