@@ -166,8 +166,11 @@ Public Class ISBNBox
         Set(ByVal value As ISBN)
 
             With value
-                ' Type must be set first. Switching to ISBN13 writes buf into PreTextBox, and
-                ' the prefix line below overwrites it.
+                ' The old title goes first, so that the switch of type checks no number made of
+                ' old parts: an ISBN-10 'x' does not fit the ISBN-13 form. Type must be set
+                ' next. Switching to ISBN13 writes buf into PreTextBox, and the prefix line
+                ' below overwrites it.
+                TtlTextBox.Text = ""
                 Type = .Type
                 PreTextBox.Text = .Prefix
                 CheckTextBox.Text = .CheckDigit

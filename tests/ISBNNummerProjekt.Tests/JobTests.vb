@@ -1,5 +1,7 @@
+Imports System.Linq
+
 ''' <summary>
-''' One test a job of the main window, driven through its controls.
+''' One test a job of the main window, driven through its controls as the user drives them.
 ''' </summary>
 Public Class JobTests
     Inherits MainFormTest
@@ -26,9 +28,115 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub Job02_TypedNumberGetsItsCheckDigitIsCheckedAndListed()
+        Type("16", "148410")
+        Assert.Equal("0", Form.myIsbnBox.CheckTextBox.Text)
+        Assert.Equal(Color.LightGreen, Form.myIsbnBox.CheckTextBox.BackColor)
+        Assert.True(Form.myIsbnBox.IsValid)
+        Assert.Equal({"978-3-16-148410-0"}, Form.IsbnListBox.Items.Cast(Of String))
+    End Sub
+
+    <Fact>
+    Public Sub Job03_GroupFromItsMenuAndCheckDigitOnRequest()
+        Form.myIsbnBox.GroupComboBox.SelectedItem = "Japan"
+        Assert.Equal("4", Form.myIsbnBox.GrNrTextBox.Text)
+        Type("16", "148410", "5")
+        Assert.Equal(Color.Red, Form.myIsbnBox.CheckTextBox.BackColor)
+        Form.myIsbnBox.CalcCheckDigitMenuItem.PerformClick()
+        Assert.Equal("978-4-16-148410-7", Form.myIsbnBox.MomentaryISBN)
+        Assert.Equal(Color.LightGreen, Form.myIsbnBox.CheckTextBox.BackColor)
+    End Sub
+
+    <Fact>
+    Public Sub Job04_NextNumberOfTheSamePublisher()
+        Type("16", "148410")
+        Form.AddButton.PerformClick()
+        Assert.Equal("978-3-16-148411-7", Form.myIsbnBox.MomentaryISBN)
+    End Sub
+
+    <Fact>
+    Public Sub Job05_RandomNumberIsValidWithPrefix978AndTheBoxGroup()
+        Form.myIsbnBox.GroupComboBox.SelectedItem = "Japan"
+        Form.RandomButton.PerformClick()
+        Assert.StartsWith("978-4-", Form.myIsbnBox.MomentaryISBN)
+        Assert.True(Form.myIsbnBox.IsValid)
+    End Sub
+
+    <Fact>
     Public Sub Job06_QuickCheckTakesUpperCaseX()
         Form.StripTextBox.Text = "3-16-148410-X"
         Assert.Contains("3-16-148410-X ist gültig", Says(AddressOf Form.StripCheckButton.PerformClick))
+    End Sub
+
+    <Fact>
+    Public Sub Job07_QuickCheckTextIntoTheBox()
+        Form.StripTextBox.Text = "ISBN 3-16-148410-X"
+        Form.OvertakeToolStripButton.PerformClick()
+        Assert.Equal(ISBNType.ISBN10, Form.myIsbnBox.Type)
+        Assert.Equal("3-16-148410-X", Form.myIsbnBox.MomentaryISBN)
+        Assert.True(Form.myIsbnBox.IsValid)
+    End Sub
+
+    <Fact>
+    Public Sub Job08_TypeSwitchDropsAndRestoresThePrefix()
+        Form.TypeChooseComboBox.SelectedIndex = 1
+        Assert.Equal(ISBNType.ISBN10, Form.myIsbnBox.Type)
+        Assert.DoesNotContain(Form.myIsbnBox.PreTextBox, Form.myIsbnBox.Controls.Cast(Of Control))
+        Assert.False(Form.EanStripButton.Enabled)
+        Assert.True(Form.ConvertStripButton.Enabled)
+
+        Form.TypeChooseComboBox.SelectedIndex = 0
+        Assert.Equal("978-3---", Form.myIsbnBox.MomentaryISBN)
+        Assert.True(Form.EanStripButton.Enabled)
+        Assert.False(Form.ConvertStripButton.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub Job09_ConvertIsbn10ToIsbn13()
+        Form.TypeChooseComboBox.SelectedIndex = 1
+        Type("16", "148410")
+        Assert.Equal("3-16-148410-x", Form.myIsbnBox.MomentaryISBN)
+        Form.ConvertStripButton.PerformClick()
+        Assert.Equal(ISBNType.ISBN13, Form.myIsbnBox.Type)
+        Assert.Equal("978-3-16-148410-0", Form.myIsbnBox.MomentaryISBN)
+    End Sub
+
+    <Fact>
+    Public Sub Job10_BarcodeIsDrawnCopiedAndSaved()
+        Type("16", "148410")
+        Form.EanStripButton.PerformClick()
+        Assert.Equal("9783161484100", Decode(Form.EanPictureBox.Image))
+
+        ' Mono hands no image back from its clipboard, so only its presence is read.
+        Clipboard.SetText("kein Bild")
+        Form.KopierenToolStripMenuItem1.PerformClick()
+        Assert.True(Clipboard.ContainsImage())
+
+        Dim file As String = IO.Path.Combine(NewFolder(), "ean.png")
+        Form.myImageFileSaveDialog.FilterIndex = 4
+        SaveAs(Form.myImageFileSaveDialog, file, AddressOf Form.SaveButton.PerformClick)
+        Using saved As Image = Image.FromFile(file)
+            Assert.Equal(Imaging.ImageFormat.Png, saved.RawFormat)
+            Assert.Equal("9783161484100", Decode(saved))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Job11_CutCopyAndPasteTheNumber()
+        Type("16", "148410")
+        Form.AusschneidenToolStripMenuItem.PerformClick()
+        Assert.Equal("978-3---", Form.myIsbnBox.MomentaryISBN)
+        Assert.Equal("978-3-16-148410-0", Clipboard.GetText())
+        Form.EinfügenToolStripMenuItem.PerformClick()
+        Assert.Equal("978-3-16-148410-0", Form.myIsbnBox.MomentaryISBN)
+        Clipboard.SetText("keine Nummer")
+        Form.KopierenToolStripMenuItem.PerformClick()
+        Assert.Equal("978-3-16-148410-0", Clipboard.GetText())
+
+        ' Text that is no ISBN goes into the quick-check box.
+        Clipboard.SetText("keine Nummer")
+        Form.EinfügenToolStripMenuItem.PerformClick()
+        Assert.Equal("keine Nummer", Form.StripTextBox.Text)
     End Sub
 
     <Fact>
@@ -49,11 +157,102 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub Job13_HistoryAddTakeBarcodeExportAndDelete()
+        Form.AutomatischZurListeHinzuToolStripMenuItem.PerformClick()
+        Type("16", "148410")
+        Assert.Empty(Form.IsbnListBox.Items)
+        Form.AddToListBoxButton.PerformClick()
+        Form.NewButton.PerformClick()
+        Type("16", "148411")
+        Form.AddToListBoxButton.PerformClick()
+        Assert.Equal({"978-3-16-148410-0", "978-3-16-148411-7"}, Form.IsbnListBox.Items.Cast(Of String))
+
+        ' The right-click menu works on the selected number.
+        Dim choose = Sub(index As Integer)
+                         Form.IsbnListBox.ClearSelected()
+                         Form.IsbnListBox.SelectedIndex = index
+                         Raise(Form.IsbnListBox, "OnClick", EventArgs.Empty)
+                     End Sub
+        choose(1)
+        Form.EanErzeugenToolStripMenuItem.PerformClick()
+        Assert.Equal("9783161484117", Decode(Form.EanPictureBox.Image))
+        choose(0)
+        Form.OverTakeButton.PerformClick()
+        Assert.Equal("978-3-16-148410-0", Form.myIsbnBox.MomentaryISBN)
+
+        Dim file As String = IO.Path.Combine(NewFolder(), "auswahl.xml")
+        SaveAs(Form.myXmlSaveFileDialog, file, AddressOf Form.ExportierenToolStripMenuItem.PerformClick)
+        Dim doc As New Xml.XmlDocument
+        doc.Load(file)
+        Assert.Equal({"978-3-16-148410-0"}, doc.SelectNodes("/Isbn_Nummern/ISBN").Cast(Of Xml.XmlNode).Select(Function(n) n.InnerText))
+
+        Form.LöschenToolStripMenuItem.PerformClick()
+        Assert.Equal({"978-3-16-148411-7"}, Form.IsbnListBox.Items.Cast(Of String))
+        choose(0)
+        Form.AlleLöschenToolStripMenuItem.PerformClick()
+        Assert.Empty(Form.IsbnListBox.Items)
+    End Sub
+
+    <Fact>
+    Public Sub Job14_ExportWholeHistoryWithBarcodeImages()
+        ISBN_Nummer_Projekt.My.Settings.EAN_Bild_mit_Xml_speichern = True
+        ISBN_Nummer_Projekt.My.Settings.StandardErweiterung = ".png"
+        Type("16", "148410")
+        Form.NewButton.PerformClick()
+        Type("16", "148411")
+
+        ' The images are written into the current folder.
+        Dim folder As String = NewFolder()
+        Dim before As String = Environment.CurrentDirectory
+        Environment.CurrentDirectory = folder
+        SaveAs(Form.myXmlSaveFileDialog, IO.Path.Combine(folder, "alle.xml"), AddressOf Form.ExportierenStripItem.PerformClick)
+        Environment.CurrentDirectory = before
+
+        Assert.NotEmpty(Application.OpenForms.OfType(Of ProgressDialog))
+        Dim doc As New Xml.XmlDocument
+        doc.Load(IO.Path.Combine(folder, "alle.xml"))
+        Assert.Equal("Isbn_Nummern", doc.DocumentElement.Name)
+        Assert.Equal({"978-3-16-148410-0 978-3-16-148410-0.png", "978-3-16-148411-7 978-3-16-148411-7.png"},
+                     doc.DocumentElement.ChildNodes.Cast(Of Xml.XmlElement).Select(Function(n) n.Name & ":" & n.InnerText & " " & n.GetAttribute("BarcodeImage")).Select(Function(s) s.Replace("ISBN:", "")))
+        Using image As Image = Image.FromFile(IO.Path.Combine(folder, "978-3-16-148411-7.png"))
+            Assert.Equal("9783161484117", Decode(image))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Job15_FixedFieldsAreLockedAndKept()
+        Form.PublisherStripTextBox.Text = "16"
+        Form.PublisherFestStrip.PerformClick()
+        Assert.False(Form.myIsbnBox.PubNrTextBox.Enabled)
+        Assert.True(ISBN_Nummer_Projekt.My.Settings.Verlagsnummer_festsetzen)
+        Form.myIsbnBox.TtlTextBox.Text = "148410"
+        Form.NewButton.PerformClick()
+        Assert.Equal("978-3-16--", Form.myIsbnBox.MomentaryISBN)
+
+        Form.GroupFestStrip.PerformClick()
+        Assert.True(Form.myIsbnBox.GrNrTextBox.Enabled)
+        Assert.False(ISBN_Nummer_Projekt.My.Settings.Gruppennummer_festsetzen)
+    End Sub
+
+    <Fact>
     Public Sub Job16_OptionsTakeEffectAreStoredAndReset()
+        Form.GruppennummernNurLautListeToolStripMenuItem.PerformClick()
         Form.WährendDerEingabePrüfenToolStripMenuItem.PerformClick()
-        Assert.False(ISBN_Nummer_Projekt.My.Settings.Pruefung_waehrend_Eingabe)
-        Type("16", "148410", "5")
+        Form.PruefzifferAutomatischBerechnenToolStripMenuItem.PerformClick()
+        Form.EnterTasteLöschtAlteNummerToolStripMenuItem.PerformClick()
+        Form.AutomatischZurListeHinzuToolStripMenuItem.PerformClick()
+        With ISBN_Nummer_Projekt.My.Settings
+            Assert.False(.GruppenNummern_nur_laut_Liste Or .Pruefung_waehrend_Eingabe Or .Automatische_Pruefziffer Or .Enter_loescht_Feld Or .Automatisch_hinzufuegen)
+        End With
+
+        ' No check digit is filled in, a wrong one is not marked, and a group outside the list passes.
+        Form.myIsbnBox.GrNrTextBox.Text = "6"
+        Type("16", "148410")
+        Assert.Equal("", Form.myIsbnBox.CheckTextBox.Text)
+        Form.myIsbnBox.CheckTextBox.Text = "5"
         Assert.NotEqual(Color.Red, Form.myIsbnBox.CheckTextBox.BackColor)
+        Form.AddButton.PerformClick()
+        Assert.Equal("978-6-16-148411-8", Form.myIsbnBox.MomentaryISBN)
 
         Says(AddressOf Form.AufWerkseinstellungenZurücksetzenbToolStripMenuItem.PerformClick, DialogResult.Yes)
         Assert.True(Form.WährendDerEingabePrüfenToolStripMenuItem.Checked)
@@ -67,13 +266,22 @@ Public Class JobTests
         OnDialog(AddressOf Form.EinstellungenToolStripMenuItem.PerformClick,
                  Sub(f)
                      Dim dialog As OptionsDialog = CType(f, OptionsDialog)
-                     dialog.TextBox3.Text = "16"
-                     dialog.PubCheck.Checked = True
+                     dialog.TreeView1.SelectedNode = dialog.TreeView1.Nodes.Find("OutputNode", True)(0)
+                     Assert.True(dialog.OutputGroupBox.Visible)
+                     dialog.CheckBox6.Checked = True
+                     dialog.pathTextBox.Text = "/tmp"
                      dialog.ComboBox1.SelectedItem = ".png"
+                     dialog.CheckBox7.Checked = True
+                     dialog.AskEndCheck.Checked = False
+                     dialog.PubCheck.Checked = True
+                     dialog.TextBox3.Text = "16"
                      dialog.OK_Button.PerformClick()
                  End Sub)
-        Assert.Equal("16", ISBN_Nummer_Projekt.My.Settings.Standard_Verlagsnummer)
-        Assert.Equal(".png", ISBN_Nummer_Projekt.My.Settings.StandardErweiterung)
+        With ISBN_Nummer_Projekt.My.Settings
+            .Reload()
+            Assert.Equal({"/tmp", ".png", "16"}, {.StandardPfad, .StandardErweiterung, .Standard_Verlagsnummer})
+            Assert.True(.EAN_Bild_mit_Xml_speichern And Not .Vor_Beenden_Nachfragen)
+        End With
         Assert.Equal("16", Form.PublisherStripTextBox.Text)
         Assert.True(Form.PublisherFestStrip.Checked)
 
@@ -85,6 +293,43 @@ Public Class JobTests
                  End Sub)
         Assert.True(Form.GruppennummernNurLautListeToolStripMenuItem.Checked)
         Assert.True(ISBN_Nummer_Projekt.My.Settings.GruppenNummern_nur_laut_Liste)
+    End Sub
+
+    <Fact>
+    Public Sub Job18_InfoOpensAndCloses()
+        Dim about As IsbnAboutBox = Nothing
+        OnDialog(AddressOf Form.UeberToolStripMenuItem.PerformClick,
+                 Sub(f)
+                     about = CType(f, IsbnAboutBox)
+                     about.OK_Button.PerformClick()
+                 End Sub)
+        Assert.Contains("Version", about.InfoLabel.Text)
+        Assert.False(about.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub Job19_ClosingAsksFirstAndSavesTheSettings()
+        ISBN_Nummer_Projekt.My.Settings.StandardPfad = "/tmp"
+        Assert.Contains("wirklich beenden", Says(AddressOf Form.Close, DialogResult.No))
+        Assert.True(Form.Visible)
+        Says(AddressOf Form.Close, DialogResult.Yes)
+        Assert.True(Form.IsDisposed)
+        ISBN_Nummer_Projekt.My.Settings.Reload()
+        Assert.Equal("/tmp", ISBN_Nummer_Projekt.My.Settings.StandardPfad)
+    End Sub
+
+    <Fact>
+    Public Sub Job20_IsbnClassParsesChecksMendsAndConverts()
+        Dim isbn13 As New ISBN("ISBN 978-3-16-148410-5")
+        Assert.Equal(ISBNType.ISBN13, isbn13.Type)
+        Assert.False(isbn13.IsValid)
+        isbn13.MakeValid()
+        Assert.Equal("978-3-16-148410-0", isbn13(True, True))
+
+        Dim isbn10 As New ISBN("3-16-148410-X")
+        Assert.True(isbn10.IsValid)
+        Assert.Equal("978-3-16-148410-0", ISBN.Convert(isbn10)(True, True))
+        Assert.Null(ISBN.Convert(isbn13))
     End Sub
 
 End Class

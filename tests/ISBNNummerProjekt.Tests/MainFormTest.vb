@@ -12,15 +12,21 @@ Public MustInherit Class MainFormTest
     Protected ReadOnly Form As Form1
 
     Protected Sub New()
-        ' TxtParser reads Groupnumbers.txt beside the running exe, which here is the test host.
-        Dim groups As String = IO.Path.Combine(Application.StartupPath, "Groupnumbers.txt")
-        If Not IO.File.Exists(groups) Then IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Groupnumbers.txt"), groups)
+        PlaceGroupList()
         ' Mono's Reset stores the defaults only of values already loaded, so they are loaded first.
         Dim loaded As String = ISBN_Nummer_Projekt.My.Settings.StandardPfad
         ISBN_Nummer_Projekt.My.Settings.Reset()
         Form = ISBN_Nummer_Projekt.My.MyProject.Forms.Form1
         Form.Show()
         Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' TxtParser reads Groupnumbers.txt beside the running exe, which here is the test host.
+    ''' </summary>
+    Friend Shared Sub PlaceGroupList()
+        Dim groups As String = IO.Path.Combine(Application.StartupPath, "Groupnumbers.txt")
+        If Not IO.File.Exists(groups) Then IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Groupnumbers.txt"), groups)
     End Sub
 
     ''' <summary>
@@ -52,6 +58,14 @@ Public MustInherit Class MainFormTest
     End Function
 
     ''' <summary>
+    ''' Runs the action and saves through the file dialog it opens, under the given path.
+    ''' </summary>
+    Protected Shared Sub SaveAs(ByVal dialog As FileDialog, ByVal path As String, ByVal action As Action)
+        dialog.FileName = path
+        OnDialog(action, Sub(f) CType(f.AcceptButton, Button).PerformClick())
+    End Sub
+
+    ''' <summary>
     ''' Raises a control's event as the user's action does, through its protected On... method.
     ''' </summary>
     Protected Shared Sub Raise(ByVal target As Control, ByVal onEvent As String, ByVal e As EventArgs)
@@ -67,9 +81,27 @@ Public MustInherit Class MainFormTest
         Form.myIsbnBox.TtlTextBox.Text = title
     End Sub
 
+    ''' <summary>
+    ''' The number that a barcode picture holds.
+    ''' </summary>
+    Protected Shared Function Decode(ByVal picture As Image) As String
+        Return New ZXing.BarcodeReader().Decode(New Bitmap(picture)).Text
+    End Function
+
+    ''' <summary>
+    ''' A new folder for the files that a test writes.
+    ''' </summary>
+    Protected Shared Function NewFolder() As String
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+        IO.Directory.CreateDirectory(folder)
+        Return folder
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         ISBN_Nummer_Projekt.My.Settings.Vor_Beenden_Nachfragen = False
-        Form.Close()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+            f.Close()
+        Next
         Form.Dispose()
     End Sub
 
