@@ -212,8 +212,8 @@ Public Class JobTests
         Dim doc As New Xml.XmlDocument
         doc.Load(IO.Path.Combine(folder, "alle.xml"))
         Assert.Equal("Isbn_Nummern", doc.DocumentElement.Name)
-        Assert.Equal({"978-3-16-148410-0 978-3-16-148410-0.png", "978-3-16-148411-7 978-3-16-148411-7.png"},
-                     doc.DocumentElement.ChildNodes.Cast(Of Xml.XmlElement).Select(Function(n) n.Name & ":" & n.InnerText & " " & n.GetAttribute("BarcodeImage")).Select(Function(s) s.Replace("ISBN:", "")))
+        Assert.Equal({"ISBN 978-3-16-148410-0 978-3-16-148410-0.png", "ISBN 978-3-16-148411-7 978-3-16-148411-7.png"},
+                     doc.DocumentElement.ChildNodes.Cast(Of Xml.XmlElement).Select(Function(n) n.Name & " " & n.InnerText & " " & n.GetAttribute("BarcodeImage")))
         Using image As Image = Image.FromFile(IO.Path.Combine(folder, "978-3-16-148411-7.png"))
             Assert.Equal("9783161484117", Decode(image))
         End Using
