@@ -166,17 +166,17 @@ Public Class ISBNBox
         Set(ByVal value As ISBN)
 
             With value
-                ' The old title goes first, so that the switch of type checks no number made of
-                ' old parts: an ISBN-10 'x' does not fit the ISBN-13 form. Type must be set
-                ' next. Switching to ISBN13 writes buf into PreTextBox, and the prefix line
-                ' below overwrites it.
+                ' The old title goes first and the new one last: without a title no number is
+                ' checked, so only the complete new number is, never a mix of old and new
+                ' parts. Type must be set next. Switching to ISBN13 writes buf into
+                ' PreTextBox, and the prefix line below overwrites it.
                 TtlTextBox.Text = ""
                 Type = .Type
                 PreTextBox.Text = .Prefix
                 CheckTextBox.Text = .CheckDigit
-                TtlTextBox.Text = .TitleNumber
-                PubNrTextBox.Text = .PublisherNumber
                 GrNrTextBox.Text = .GroupNumber
+                PubNrTextBox.Text = .PublisherNumber
+                TtlTextBox.Text = .TitleNumber
             End With
         End Set
     End Property

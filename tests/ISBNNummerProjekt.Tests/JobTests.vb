@@ -78,6 +78,17 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub TakenNumberReplacesEveryPartOfTheOldOne()
+        Form.StripTextBox.Text = "3-16-148410-X"
+        Form.OvertakeToolStripButton.PerformClick()
+        Form.StripTextBox.Text = "978-0-306-40615-7"
+        Form.OvertakeToolStripButton.PerformClick()
+        Assert.Equal("978-0-306-40615-7", Form.myIsbnBox.MomentaryISBN)
+        Assert.Equal(Color.LightGreen, Form.myIsbnBox.CheckTextBox.BackColor)
+        Assert.Equal({"3-16-148410-X", "978-0-306-40615-7"}, Form.IsbnListBox.Items.Cast(Of String))
+    End Sub
+
+    <Fact>
     Public Sub Job08_TypeSwitchDropsAndRestoresThePrefix()
         Form.TypeChooseComboBox.SelectedIndex = 1
         Assert.Equal(ISBNType.ISBN10, Form.myIsbnBox.Type)
