@@ -111,7 +111,8 @@ Public Class ISBNBox
                 PreTextBox.BackColor = Me.BackColor
             End If
             gl_DefaultPrefix = value
-            PreTextBox.Text = value
+            ' Under ISBN10 the prefix is kept in buf, as MeTypeChanged keeps it.
+            If Type = ISBNType.ISBN10 Then buf = value Else PreTextBox.Text = value
         End Set
     End Property
 
@@ -478,7 +479,7 @@ Public Class ISBNBox
     ''' Setzt alle Eingabefelder wieder auf Standard zurück.
     ''' </summary>
     Public Sub Clear()
-        PreTextBox.Text = IIf(DefaultPrefix <> "", DefaultPrefix, "")
+        If Type = ISBNType.ISBN10 Then buf = DefaultPrefix Else PreTextBox.Text = IIf(DefaultPrefix <> "", DefaultPrefix, "")
         GrNrTextBox.Text = IIf(DefaultGroupNumber <> "", DefaultGroupNumber, "")
         PubNrTextBox.Text = IIf(DefaultPublisherNumber <> "", DefaultPublisherNumber, "")
         TtlTextBox.Text = ""

@@ -168,6 +168,19 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub NewUnderIsbn10KeepsTheFixedPrefixOutOfTheCount()
+        Form.TypeChooseComboBox.SelectedIndex = 1
+        Form.NewButton.PerformClick()
+        Type("16", "148410", "X")
+        Assert.Equal(Color.LightGreen, Form.myIsbnBox.CheckTextBox.BackColor)
+        Assert.True(Form.myIsbnBox.IsValid)
+        Assert.Equal({"3-16-148410-X"}, Form.IsbnListBox.Items.Cast(Of String))
+        Form.NewButton.PerformClick()
+        Form.TypeChooseComboBox.SelectedIndex = 0
+        Assert.Equal("978-3---", Form.myIsbnBox.MomentaryISBN)
+    End Sub
+
+    <Fact>
     Public Sub Job13_HistoryAddTakeBarcodeExportAndDelete()
         Form.AutomatischZurListeHinzuToolStripMenuItem.PerformClick()
         Type("16", "148410")
