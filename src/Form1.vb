@@ -32,19 +32,27 @@ Public Class Form1
     Private Sub LoadSettings()
         ' Reload replaces in-memory values with the stored ones, so anything changed through the
         ' menus but not yet saved is dropped here. Assigning Checked below raises the
-        ' CheckedChanged handlers, which pass the values on to myIsbnBox.
+        ' CheckedChanged handlers, which pass the values on to myIsbnBox; the fixed fields'
+        ' handlers read the value beside them, so each value is set before its check.
         My.Settings.Reload()
         GruppennummernNurLautListeToolStripMenuItem.Checked() = My.Settings.GruppenNummern_nur_laut_Liste
         WährendDerEingabePrüfenToolStripMenuItem.Checked = My.Settings.Pruefung_waehrend_Eingabe
         PruefzifferAutomatischBerechnenToolStripMenuItem.Checked = My.Settings.Automatische_Pruefziffer
         EnterTasteLöschtAlteNummerToolStripMenuItem.Checked = My.Settings.Enter_loescht_Feld
         AutomatischZurListeHinzuToolStripMenuItem.Checked = My.Settings.Automatisch_hinzufuegen
-        PrefixFestStrip.Checked = My.Settings.Prefix_Festsetzen
         PrefixStripTextBox.Text = My.Settings.Standard_Prefix
+        PrefixFestStrip.Checked = My.Settings.Prefix_Festsetzen
+        ' The combo lists the countries in row order; the stored group number chooses its row.
+        Dim groups As DataTable = TxtParser.GetGroups
+        For Each row As DataRow In groups.Rows
+            If row.Item("Gruppennummer").ToString = My.Settings.Standard_Gruppennummer Then GroupStripComboBox.SelectedIndex = groups.Rows.IndexOf(row)
+        Next row
+        ' Unchecked first, so that a stored check raises its handler and fixes the chosen group
+        ' even when the check was set already; unchecking keeps the box's group.
+        GroupFestStrip.Checked = False
         GroupFestStrip.Checked = My.Settings.Gruppennummer_festsetzen
-        GroupStripComboBox.Text = My.Settings.Standard_Gruppennummer
-        PublisherFestStrip.Checked = My.Settings.Verlagsnummer_festsetzen
         PublisherStripTextBox.Text = My.Settings.Standard_Verlagsnummer
+        PublisherFestStrip.Checked = My.Settings.Verlagsnummer_festsetzen
     End Sub
 
     Private Sub AddToolTips()

@@ -320,6 +320,30 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub StoredFixedFieldsReachTheBox()
+        OnDialog(AddressOf Form.EinstellungenToolStripMenuItem.PerformClick,
+                 Sub(f)
+                     Dim dialog As OptionsDialog = CType(f, OptionsDialog)
+                     dialog.TextBox2.Text = "4"
+                     dialog.PubCheck.Checked = True
+                     dialog.TextBox3.Text = "16"
+                     dialog.AskEndCheck.Checked = False
+                     dialog.OK_Button.PerformClick()
+                 End Sub)
+        Form.NewButton.PerformClick()
+        Assert.Equal("978-4-16--", Form.myIsbnBox.MomentaryISBN)
+        Assert.False(Form.myIsbnBox.GrNrTextBox.Enabled Or Form.myIsbnBox.PubNrTextBox.Enabled)
+
+        Using second As New Form1
+            second.Show()
+            second.NewButton.PerformClick()
+            Assert.Equal("978-4-16--", second.myIsbnBox.MomentaryISBN)
+            Assert.False(second.myIsbnBox.GrNrTextBox.Enabled Or second.myIsbnBox.PubNrTextBox.Enabled)
+            second.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Job18_InfoOpensAndCloses()
         Dim about As IsbnAboutBox = Nothing
         OnDialog(AddressOf Form.UeberToolStripMenuItem.PerformClick,
