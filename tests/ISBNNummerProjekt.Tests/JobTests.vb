@@ -367,6 +367,26 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub DefaultsThatWereOnlyReadAreStoredAsThemselves()
+        ' A first start: no stored settings and none loaded yet, so every value is only read from its default.
+        For Each stored As String In IO.Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "user.config", IO.SearchOption.AllDirectories)
+            If stored.Contains(AppDomain.CurrentDomain.FriendlyName & "_") Then IO.File.Delete(stored)
+        Next
+        ISBN_Nummer_Projekt.My.Settings.PropertyValues.Clear()
+        Using first As New Form1
+            first.Show()
+            Says(AddressOf first.Close, DialogResult.Yes)
+        End Using
+        ISBN_Nummer_Projekt.My.Settings.Reload()
+        Assert.Equal({".bmp", "978"}, {ISBN_Nummer_Projekt.My.Settings.StandardErweiterung, ISBN_Nummer_Projekt.My.Settings.Standard_Prefix})
+        OnDialog(AddressOf Form.EinstellungenToolStripMenuItem.PerformClick,
+                 Sub(f)
+                     Assert.Equal(".bmp", CType(f, OptionsDialog).ComboBox1.SelectedItem)
+                     CType(f, OptionsDialog).Cancel_Button.PerformClick()
+                 End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Job20_IsbnClassParsesChecksMendsAndConverts()
         Dim isbn13 As New ISBN("ISBN 978-3-16-148410-5")
         Assert.Equal(ISBNType.ISBN13, isbn13.Type)
