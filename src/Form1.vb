@@ -40,18 +40,21 @@ Public Class Form1
         PruefzifferAutomatischBerechnenToolStripMenuItem.Checked = My.Settings.Automatische_Pruefziffer
         EnterTasteLöschtAlteNummerToolStripMenuItem.Checked = My.Settings.Enter_loescht_Feld
         AutomatischZurListeHinzuToolStripMenuItem.Checked = My.Settings.Automatisch_hinzufuegen
+        ' Each fixed field is unchecked first, so that a stored check raises its handler and hands
+        ' the stored value to the box even when the check was set already; unchecking the group
+        ' keeps the box's group.
         PrefixStripTextBox.Text = My.Settings.Standard_Prefix
+        PrefixFestStrip.Checked = False
         PrefixFestStrip.Checked = My.Settings.Prefix_Festsetzen
         ' The combo lists the countries in row order; the stored group number chooses its row.
         Dim groups As DataTable = TxtParser.GetGroups
         For Each row As DataRow In groups.Rows
             If row.Item("Gruppennummer").ToString = My.Settings.Standard_Gruppennummer Then GroupStripComboBox.SelectedIndex = groups.Rows.IndexOf(row)
         Next row
-        ' Unchecked first, so that a stored check raises its handler and fixes the chosen group
-        ' even when the check was set already; unchecking keeps the box's group.
         GroupFestStrip.Checked = False
         GroupFestStrip.Checked = My.Settings.Gruppennummer_festsetzen
         PublisherStripTextBox.Text = My.Settings.Standard_Verlagsnummer
+        PublisherFestStrip.Checked = False
         PublisherFestStrip.Checked = My.Settings.Verlagsnummer_festsetzen
     End Sub
 

@@ -344,6 +344,27 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub NewValuesOfFieldsFixedAlreadyReachTheBox()
+        ' The prefix is fixed at the start; the publisher is fixed by the first pass.
+        For Each publisher As String In {"16", "17"}
+            OnDialog(AddressOf Form.EinstellungenToolStripMenuItem.PerformClick,
+                     Sub(f)
+                         Dim dialog As OptionsDialog = CType(f, OptionsDialog)
+                         dialog.TextBox1.Text = "979"
+                         dialog.PubCheck.Checked = True
+                         dialog.TextBox3.Text = publisher
+                         dialog.OK_Button.PerformClick()
+                     End Sub)
+        Next publisher
+        Form.NewButton.PerformClick()
+        Assert.Equal("979-3-17--", Form.myIsbnBox.MomentaryISBN)
+
+        Says(AddressOf Form.AufWerkseinstellungenZurücksetzenbToolStripMenuItem.PerformClick, DialogResult.Yes)
+        Form.NewButton.PerformClick()
+        Assert.Equal("978-3---", Form.myIsbnBox.MomentaryISBN)
+    End Sub
+
+    <Fact>
     Public Sub Job18_InfoOpensAndCloses()
         Dim about As IsbnAboutBox = Nothing
         OnDialog(AddressOf Form.UeberToolStripMenuItem.PerformClick,
