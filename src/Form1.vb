@@ -81,13 +81,15 @@ Public Class Form1
             Dim Existing As New ISBN(myIsbnBox.MomentaryISBN, myIsbnBox.Type, GruppennummernNurLautListeToolStripMenuItem.Checked)
             myIsbnBox.SetISBN = NextTitle(Existing)
         Catch ex As Exception
-            ' Matching is on the exact runtime type. Only System.Exception and FormatException
-            ' show a message; any other exception type is caught without one.
+            ' Matching is on the exact runtime type. FormatException has its own caption; every
+            ' other exception type shows the general one.
             Select Case ex.GetType
                 Case GetType(System.Exception)
                 MessageBox.Show(ex.Message, "Nächste Nummer kann nicht ermittelt werden:", MessageBoxButtons.OK)
             Case GetType(System.FormatException)
                 MessageBox.Show(ex.Message, "ISBN unvollständig oder falsch:", MessageBoxButtons.OK)
+            Case Else
+                MessageBox.Show(ex.Message, "Nächste Nummer kann nicht ermittelt werden:", MessageBoxButtons.OK)
             End Select
 
         End Try
@@ -256,10 +258,11 @@ Public Class Form1
             ' The prefix is always 978 here, independent of the fixed-prefix setting; the group
             ' comes from the box.
             myIsbnBox.SetISBN = CreateRandomNumber("978", myIsbnBox.GrNrTextBox.Text)
-            RandomButton.Enabled = True
-            Me.Cursor = Cursors.Arrow
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Fehler bei der Zufallszahlenerzeugung:", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        Finally
+            RandomButton.Enabled = True
+            Me.Cursor = Cursors.Arrow
         End Try
      
     End Sub
@@ -309,7 +312,7 @@ Public Class Form1
                     myImageFileSaveDialog.DefaultExt = "bmp"
             End Select
             MakeSaveReady.Save(myImageFileSaveDialog.FileName, MyImageFormat)
-            My.Settings.StandardPfad = myImageFileSaveDialog.InitialDirectory
+            My.Settings.StandardPfad = IO.Path.GetDirectoryName(myImageFileSaveDialog.FileName)
         End If
     End Sub
 
@@ -326,6 +329,7 @@ Public Class Form1
         Dim grSave As Graphics = Graphics.FromImage(bmSave)
         grSave.FillRectangle(Brushes.White, New Rectangle(New Point(0, 0), bmSave.Size))
         grSave.DrawImage(ImageToSave, 0, 0)
+        grSave.Dispose()
         Return bmSave
     End Function
 
@@ -485,7 +489,7 @@ Public Class Form1
             Next
             'RootNode anhängen an XmlDoc
             AppendList(CreateXmlDoc(), IsbnCollection).Save(myXmlSaveFileDialog.FileName)
-            My.Settings.StandardPfad = myXmlSaveFileDialog.InitialDirectory
+            My.Settings.StandardPfad = IO.Path.GetDirectoryName(myXmlSaveFileDialog.FileName)
         End If
     End Sub
     'Leeres Xml-Doc erzeugen.
@@ -510,15 +514,15 @@ Public Class Form1
         Dim myIsbn13 As ISBN
 
         ' The guard and the progress maximum use the whole history count, even when only the
-        ' selected items are passed in. With an empty history no root element is added, and only
-        ' the declaration is returned.
+        ' selected items are passed in. With an empty history only the declaration and the empty
+        ' root element are returned.
+        'RootElement anlegen
+        myXmlDoc.AppendChild(myXmlDoc.CreateElement("Isbn_Nummern"))
         If IsbnListBox.Items.Count >= 1 Then
             Me.Cursor = Cursors.WaitCursor
             P.DialogProgressBar.Step = 1
             P.DialogProgressBar.Maximum = IsbnListBox.Items.Count
             P.Show()
-            'RootElement anlegen
-            myXmlDoc.AppendChild(myXmlDoc.CreateElement("Isbn_Nummern"))
             'RootNode bestimmen
             myRoot = myXmlDoc.DocumentElement
 
@@ -559,7 +563,9 @@ Public Class Form1
                     End Select
                     'wenn datei nicht existiert
                     If Not IO.File.Exists(my_Isbn & My.Settings.StandardErweiterung) Then
-                        MakeSaveReady(my_Ean.CreateBitmap).Save(my_Isbn & My.Settings.StandardErweiterung, my_ImgFormat)
+                        Using eanImage As Image = my_Ean.CreateBitmap, saveImage As Image = MakeSaveReady(eanImage)
+                            saveImage.Save(my_Isbn & My.Settings.StandardErweiterung, my_ImgFormat)
+                        End Using
                         'progessbar display
                         P.ProgressLabel.Text = "Bild gespeichert: " & my_Isbn & My.Settings.StandardErweiterung
                     Else
@@ -659,7 +665,7 @@ Public Class Form1
             Next
             'RootNode anhängen an XmlDoc
             AppendList(CreateXmlDoc, IsbnCollection).Save(myXmlSaveFileDialog.FileName)
-            My.Settings.StandardPfad = myXmlSaveFileDialog.InitialDirectory
+            My.Settings.StandardPfad = IO.Path.GetDirectoryName(myXmlSaveFileDialog.FileName)
         End If
     End Sub
 
@@ -722,7 +728,8 @@ Public Class Form1
             End If
         End If
         Try
-            myOptionsDialog.Close()
+            ' Closing the options dialog disposes it, so this happens only when the program ends.
+            If Not e.Cancel Then myOptionsDialog.Close()
             ' ProgressDialog here is the default form instance, not the dialogs created in
             ' AppendList.
             ProgressDialog.Close()

@@ -148,8 +148,9 @@ Public Class ISBN
     ''' <returns>BerechneteMenge</returns>
     Public ReadOnly Property TitleCount As Double
         Get
-            ' Example: a publisher number of 5 digits gives 10 ^ 3 = 1000 titles.
-            Return 10 ^ (8 - gl_publisher.Length)
+            ' Group, publisher and title together have 9 digits. Example: a group number of 1
+            ' digit and a publisher number of 5 digits give 10 ^ 3 = 1000 titles.
+            Return 10 ^ (9 - gl_group.Length - gl_publisher.Length)
         End Get
     End Property
 
@@ -378,9 +379,9 @@ Public Class ISBN
         Dim p As ISBNType
         If IsbnType = ISBNType.ISBN10 Then
             ' Passing the default ISBN10 means the type is picked by length: 17 or more characters
-            ' is read as ISBN13. The length is taken from the raw input, before ClearString
-            ' removes spaces and letters.
-            If FormatedIsbn.Length < 17 Then p = ISBNType.ISBN10 Else p = ISBNType.ISBN13
+            ' is read as ISBN13. The length is taken after ClearString removes spaces and letters,
+            ' as FromParse does.
+            If ClearString(FormatedIsbn).Length < 17 Then p = ISBNType.ISBN10 Else p = ISBNType.ISBN13
         Else
             p = IsbnType
         End If
@@ -439,7 +440,7 @@ Public Class ISBN
         ' returned.
         If Not LastTitleNumber = "-1" Then
             If LastISBN.TitleNumber.Length < LastTitleNumber.Length Then
-                LastTitleNumber = LastTitleNumber.Remove(LastISBN.TitleNumber.Length - 0 - 1)
+                LastTitleNumber = LastTitleNumber.Remove(LastISBN.TitleNumber.Length)
             ElseIf LastISBN.TitleNumber.Length > LastTitleNumber.Length Then
                 LastTitleNumber = GetNullsString(LastISBN.TitleNumber.Length - 1 - LastTitleNumber.Length) & LastTitleNumber
             End If
@@ -514,7 +515,7 @@ Public Class ISBN
             If FixedPrefix.Length < 3 Then FixedPrefix = GetNullsString(3 - FixedPrefix.Length - 1) & FixedPrefix
         End If
         If FixedGroupnumber Is Nothing Then
-            Dim groupRow As Integer = instance.Next(0, TxtParser.GetGroups().Rows.Count - 1)
+            Dim groupRow As Integer = instance.Next(0, TxtParser.GetGroups().Rows.Count)
             FixedGroupnumber = TxtParser.GetGroups().Rows(groupRow).Item("Gruppennummer")
         End If
         If FixedPublisherNumber Is Nothing Then

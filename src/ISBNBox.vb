@@ -72,8 +72,8 @@ Public Class ISBNBox
         End Get
         Set(ByVal value As ISBNType)
             gl_Type = value
-            ' Before the control is created, no event is raised, so MeTypeChanged does not add
-            ' or remove PreTextBox.
+            ' Before the control is created, no event is raised; ISBNBox_Load raises it for
+            ' ISBN10, so MeTypeChanged removes PreTextBox then.
             If Me.Created Then
                 RaiseEvent OnTypeCanged(Me, New EventArgs)
             End If
@@ -87,7 +87,7 @@ Public Class ISBNBox
     Public ReadOnly Property DigitCount() As Integer
         Get
             ' PreTextBox is counted even for ISBN10. This relies on MeTypeChanged emptying it
-            ' when switching to ISBN10.
+            ' when switching to ISBN10, or when the box loads as ISBN10.
             Return PreTextBox.Text.Length + GrNrTextBox.Text.Length + _
                    PubNrTextBox.Text.Length + TtlTextBox.Text.Length + _
                    CheckTextBox.Text.Length
@@ -227,7 +227,7 @@ Public Class ISBNBox
     ''' </summary>
     Public Property IsValid() As Boolean
         Get
-            ' Set by ToggleCheckDigitBox and by Alert on too many digits.
+            ' Set by ToggleCheckDigitBox and by Alert on too many or too few digits.
             Return gl_IsValidated
         End Get
         Set(ByVal value As Boolean)
@@ -241,15 +241,17 @@ Public Class ISBNBox
         MyBase.OnPaint(e)
         Dim g As Graphics = e.Graphics
         Dim tb As TextBox
+        Dim hyphenFont As New Font("Arial", 12.0!, FontStyle.Regular, GraphicsUnit.Pixel)
         ' Every direct child must be a TextBox, or this loop throws an InvalidCastException.
         ' The same holds for the other loops over Controls.
         For Each tb In Me.Controls
             If tb.Name <> "CheckTextBox" Then
                 ' Draws a hyphen just right of each box except the check digit box. A removed
                 ' PreTextBox gets none.
-                g.DrawString("-", New Font("Arial", 12.0!, FontStyle.Regular, GraphicsUnit.Pixel), Brushes.Black, tb.Location.X + tb.Width - 1, tb.Location.Y)
+                g.DrawString("-", hyphenFont, Brushes.Black, tb.Location.X + tb.Width - 1, tb.Location.Y)
             End If
         Next
+        hyphenFont.Dispose()
     End Sub
 
     Private Sub ISBNBox_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -259,14 +261,18 @@ Public Class ISBNBox
             AddHandler txtBox.TextChanged, AddressOf All_TextChanged
             AddHandler txtBox.Enter, AddressOf All_onEnter
         Next
+        ' The row of the default group number is chosen, else the fourth row.
+        Dim groupRow As Integer = 3
         For Each r As DataRow In TxtParser.GetGroups().Rows()
+            If r("Gruppennummer").ToString = DefaultGroupNumber Then groupRow = GroupComboBox.Items.Count
             GroupComboBox.Items.Add(r("Land"))
         Next
         ' Needs at least four group rows. Setting the index fires GrpComboBox_OnIndexChange,
         ' which overwrites GrNrTextBox.Text.
-        GroupComboBox.SelectedIndex = 3
+        GroupComboBox.SelectedIndex = groupRow
         ' Must run after SelectedIndex is set, because the group tooltip reads that index.
         AddTooltips()
+        If Type = ISBNType.ISBN10 Then RaiseEvent OnTypeCanged(Me, New EventArgs)
         If DefaultPublisherNumber() <> "" Then
             Me.TtlTextBox.Focus()
         Else
@@ -362,8 +368,9 @@ Public Class ISBNBox
             For Each temp In Controls
                 temp.BackColor = Color.IndianRed
             Next
-            ' Only TooMuch resets IsValid. Equals leaves validation to OnEnoughDigits.
+            ' TooMuch and TooLess reset IsValid. Equals leaves validation to OnEnoughDigits.
             IsValid = False
+            myTooltip.SetToolTip(CheckTextBox, "Prüfziffer: ungeprüft")
         ElseIf state = InputStates.Equals Then
             Me.BackColor = Color.LightGreen
             Dim temp As TextBox
@@ -376,6 +383,8 @@ Public Class ISBNBox
             For Each temp In Controls
                 temp.BackColor = Color.White
             Next
+            IsValid = False
+            myTooltip.SetToolTip(CheckTextBox, "Prüfziffer: ungeprüft")
 
         End If
 
@@ -428,14 +437,14 @@ Public Class ISBNBox
             Select Case Me.Type()
                 Case ISBNType.ISBN13
                     ' Setting the check digit re-enters All_TextChanged, which at full length
-                    ' raises OnEnoughDigits again and validates there. This call then
-                    ' continues and validates a second time.
+                    ' raises OnEnoughDigits again and validates there, so this call ends here.
                     Me.CheckTextBox.Text = ISBN.CalcCheckDigit13(MomentaryISBN.Replace("-", ""))
                 Case ISBNType.ISBN10
                     Me.CheckTextBox.Text = ISBN.CalcCheckDigit10(MomentaryISBN.Replace("-", ""))
                 Case Else
 
             End Select
+            Exit Sub
         End If
 
         If AutoCheck Then

@@ -29,10 +29,19 @@ Public Class JobTests
 
     <Fact>
     Public Sub Job02_TypedNumberGetsItsCheckDigitIsCheckedAndListed()
+        Dim validNumbers As Integer
+        AddHandler Form.myIsbnBox.OnValidNumberEntered, Sub() validNumbers += 1
         Type("16", "148410")
         Assert.Equal("0", Form.myIsbnBox.CheckTextBox.Text)
         Assert.Equal(Color.LightGreen, Form.myIsbnBox.CheckTextBox.BackColor)
         Assert.True(Form.myIsbnBox.IsValid)
+        Assert.Equal(1, validNumbers)
+        Assert.Equal({"978-3-16-148410-0"}, Form.IsbnListBox.Items.Cast(Of String))
+
+        ' With a digit deleted the number is no longer valid, and ">" does not list it.
+        Form.myIsbnBox.TtlTextBox.Text = "14841"
+        Form.AddToListBoxButton.PerformClick()
+        Assert.False(Form.myIsbnBox.IsValid)
         Assert.Equal({"978-3-16-148410-0"}, Form.IsbnListBox.Items.Cast(Of String))
     End Sub
 
@@ -60,6 +69,12 @@ Public Class JobTests
         Form.RandomButton.PerformClick()
         Assert.StartsWith("978-4-", Form.myIsbnBox.MomentaryISBN)
         Assert.True(Form.myIsbnBox.IsValid)
+
+        ' After a failed try the button and the cursor are ready for the next.
+        Form.myIsbnBox.GrNrTextBox.Text = ""
+        Assert.Contains("Gruppennummer ungültig", Says(AddressOf Form.RandomButton.PerformClick))
+        Assert.True(Form.RandomButton.Enabled)
+        Assert.Equal(Cursors.Arrow, Form.Cursor)
     End Sub
 
     <Fact>
@@ -100,6 +115,17 @@ Public Class JobTests
         Assert.Equal("978-3---", Form.myIsbnBox.MomentaryISBN)
         Assert.True(Form.EanStripButton.Enabled)
         Assert.False(Form.ConvertStripButton.Enabled)
+
+        ' A box set to ISBN10 before the window opens leaves the prefix out from the start.
+        Using second As New Form1
+            second.myIsbnBox.Type = ISBNType.ISBN10
+            second.Show()
+            Assert.Equal(1, second.myIsbnBox.DigitCount)
+            Assert.False(second.EanStripButton.Enabled)
+            second.TypeChooseComboBox.SelectedIndex = 0
+            Assert.Equal("978-3---", second.myIsbnBox.MomentaryISBN)
+            Says(AddressOf second.Close, DialogResult.Yes)
+        End Using
     End Sub
 
     <Fact>
@@ -221,19 +247,24 @@ Public Class JobTests
     Public Sub Job14_ExportWholeHistoryWithBarcodeImages()
         ISBN_Nummer_Projekt.My.Settings.EAN_Bild_mit_Xml_speichern = True
         ISBN_Nummer_Projekt.My.Settings.StandardErweiterung = ".png"
+        ' An empty history gives an empty list.
+        Dim folder As String = NewFolder()
+        SaveAs(Form.myXmlSaveFileDialog, IO.Path.Combine(folder, "leer.xml"), AddressOf Form.ExportierenStripItem.PerformClick)
+        Dim doc As New Xml.XmlDocument
+        doc.Load(IO.Path.Combine(folder, "leer.xml"))
+        Assert.Empty(doc.DocumentElement.ChildNodes)
+
         Type("16", "148410")
         Form.NewButton.PerformClick()
         Type("16", "148411")
 
         ' The images are written into the current folder.
-        Dim folder As String = NewFolder()
         Dim before As String = Environment.CurrentDirectory
         Environment.CurrentDirectory = folder
         SaveAs(Form.myXmlSaveFileDialog, IO.Path.Combine(folder, "alle.xml"), AddressOf Form.ExportierenStripItem.PerformClick)
         Environment.CurrentDirectory = before
 
         Assert.NotEmpty(Application.OpenForms.OfType(Of ProgressDialog))
-        Dim doc As New Xml.XmlDocument
         doc.Load(IO.Path.Combine(folder, "alle.xml"))
         Assert.Equal("Isbn_Nummern", doc.DocumentElement.Name)
         Assert.Equal({"ISBN 978-3-16-148410-0 978-3-16-148410-0.png", "ISBN 978-3-16-148411-7 978-3-16-148411-7.png"},
@@ -378,9 +409,13 @@ Public Class JobTests
 
     <Fact>
     Public Sub Job19_ClosingAsksFirstAndSavesTheSettings()
+        Dim cancelSettings As Action(Of Form) = Sub(f) CType(f, OptionsDialog).Cancel_Button.PerformClick()
+        OnDialog(AddressOf Form.EinstellungenToolStripMenuItem.PerformClick, cancelSettings)
         ISBN_Nummer_Projekt.My.Settings.StandardPfad = "/tmp"
         Assert.Contains("wirklich beenden", Says(AddressOf Form.Close, DialogResult.No))
         Assert.True(Form.Visible)
+        ' The settings dialog opens again after the exit was declined.
+        Assert.NotNull(OnDialog(AddressOf Form.EinstellungenToolStripMenuItem.PerformClick, cancelSettings))
         Says(AddressOf Form.Close, DialogResult.Yes)
         Assert.True(Form.IsDisposed)
         ISBN_Nummer_Projekt.My.Settings.Reload()
@@ -417,6 +452,7 @@ Public Class JobTests
 
         Dim isbn10 As New ISBN("3-16-148410-X")
         Assert.True(isbn10.IsValid)
+        Assert.True(New ISBN("ISBN 3-16-148410-X").IsValid)
         Assert.Equal("978-3-16-148410-0", ISBN.Convert(isbn10)(True, True))
         Assert.Null(ISBN.Convert(isbn13))
     End Sub

@@ -42,4 +42,14 @@ Public Class MainFormRuleTests
         Assert.Null(Form.EanPictureBox.Image)
     End Sub
 
+    <Fact>
+    Public Sub IsbnBoxKeepsADefaultGroupSetBeforeItLoads()
+        Using host As New Form
+            Dim box As New ISBNBox With {.DefaultGroupNumber = "4"}
+            host.Controls.Add(box)
+            host.Show()
+            Assert.Equal("978-4---", box.MomentaryISBN)
+        End Using
+    End Sub
+
 End Class
