@@ -166,13 +166,13 @@ Public Class ISBN
             ' A length that does not fit the Type gives False.
             If Me(False, False).Length = 9 Then
                 If Type = ISBNType.ISBN10 Then
-                    If Me.CalcCheckDigit10(Me(False, False)) = CheckDigit.ToLower() Then Return True Else Return False
+                    If CalcCheckDigit10(Me(False, False)) = CheckDigit.ToLower() Then Return True Else Return False
                 Else
                     Return False
                 End If
             ElseIf Me(False, False).Length = 12 Then
                 If Type = ISBNType.ISBN13 Then
-                    If Me.CalcCheckDigit13(Me(False, False)) = CheckDigit Then Return True Else Return False
+                    If CalcCheckDigit13(Me(False, False)) = CheckDigit Then Return True Else Return False
                 Else
                     Return False
                 End If
@@ -204,18 +204,17 @@ Public Class ISBN
     ''' <param name="ISBNumber">Die ISBN, deren Prüfziffer berechnet werden soll.</param>
     ''' <returns>Die berechnete Prüfziffer</returns>
     Public Shared Function CalcCheckDigit13(ByVal ISBNumber As String) As String
-        Dim penguin As Boolean = True
         ' A full 13-digit number first drops its check digit, so both 12 and 13 digits are
         ' accepted. The input must be digits only, because each character goes through CInt.
         If ISBNumber.Length = 13 Then ISBNumber = ISBNumber.Remove(12)
         Dim Wert As Integer
         Dim switch As Boolean = True
         For i As Integer = 1 To ISBNumber.Length
-            ' Weights alternate 1, 3, 1, 3 from the first digit, since switch flips on every pass
-            ' (penguin is always True). Example 978030640615: the weighted sum is 93, so the check
+            ' Weights alternate 1, 3, 1, 3 from the first digit, since switch flips on every pass.
+            ' Example 978030640615: the weighted sum is 93, so the check
             ' digit is (10 - 3) Mod 10 = 7.
             Wert += CInt(ISBNumber(i - 1).ToString()) * CInt(IIf(switch, 1, 3))
-            switch = switch Xor penguin
+            switch = Not switch
         Next
         ' The outer Mod 10 turns a sum that is already a multiple of 10 into 0 instead of 10.
         Return ((10 - (Wert Mod 10)) Mod 10).ToString()
@@ -237,7 +236,7 @@ Public Class ISBN
             Summe += CInt(ISBNumber(i).ToString()) * Multiplikator
             Multiplikator -= 1
         Next
-        Dim CheckDigit As String = (((11) - (Summe Mod (10 + 1))) Mod (10 + 1)).ToString
+        Dim CheckDigit As String = ((11 - (Summe Mod 11)) Mod 11).ToString
         ' A result of 10 cannot be written as one digit and becomes lowercase "x". IsValid lowers
         ' the stored digit before comparing, so "X" also passes.
         If CheckDigit = "10" Then Return "x"
@@ -308,36 +307,36 @@ Public Class ISBN
     ''' <param name="ISBN">Die gegebene ISBN (format- und inhaltlich richtig!)</param>
     ''' <returns>Eine gültige ISBN-Klasse</returns>
     Public Shared Function FromParse(ByVal ISBN As String, Optional ByVal IsbnType As ISBNType = ISBNType.ISBN13) As ISBN
-        Dim BtoReturn As ISBN = New ISBN()
+        Dim toReturn As ISBN = New ISBN()
 
         If ISBN Is Nothing Then
             Throw New ArgumentNullException("ISBN", "ISBN darf nicht Nothing/NULL sein")
         End If
-        BtoReturn.Type = IsbnType
+        toReturn.Type = IsbnType
         ISBN = ClearString(ISBN)
         If Regex.IsMatch(ISBN, GetRegExValidatorString(IsbnType), RegexOptions.Compiled) Then
             If IsbnType = ISBNType.ISBN13 Then
-                BtoReturn.Prefix = ISBN.Substring(0, 3)
+                toReturn.Prefix = ISBN.Substring(0, 3)
                 ' Removes the three prefix digits and the hyphen after them.
                 ISBN = ISBN.Remove(0, 4)
             End If
             ' The regex has guaranteed a hyphen after every part, so IndexOf never returns -1
             ' here. Each Remove uses the length of the part just stored, so these steps must stay
             ' in this order.
-            BtoReturn.GroupNumber = ISBN.Substring(0, ISBN.IndexOf("-"))
-            ISBN = ISBN.Remove(0, BtoReturn.GroupNumber.Length + 1)
+            toReturn.GroupNumber = ISBN.Substring(0, ISBN.IndexOf("-"))
+            ISBN = ISBN.Remove(0, toReturn.GroupNumber.Length + 1)
 
-            BtoReturn.PublisherNumber = ISBN.Substring(0, ISBN.IndexOf("-"))
-            ISBN = ISBN.Remove(0, BtoReturn.PublisherNumber.Length + 1)
+            toReturn.PublisherNumber = ISBN.Substring(0, ISBN.IndexOf("-"))
+            ISBN = ISBN.Remove(0, toReturn.PublisherNumber.Length + 1)
 
-            BtoReturn.TitleNumber = ISBN.Substring(0, ISBN.IndexOf("-"))
-            ISBN = ISBN.Remove(0, BtoReturn.TitleNumber.Length + 1)
+            toReturn.TitleNumber = ISBN.Substring(0, ISBN.IndexOf("-"))
+            ISBN = ISBN.Remove(0, toReturn.TitleNumber.Length + 1)
 
-            BtoReturn.CheckDigit = ISBN
+            toReturn.CheckDigit = ISBN
         Else
             Throw New FormatException("ISBN hat das falsche Format: " & ISBN)
         End If
-        Return BtoReturn
+        Return toReturn
     End Function
 
     Public Shared Function ClearString(ByVal StringToClean As String) As String
@@ -359,17 +358,17 @@ Public Class ISBN
     ''' Erstellt eine neue Instanz von ISBN aus einer formatierten ISBN im Stil 'ISBN-13'
     ''' </summary>
     ''' <param name="FormatedIsbn">Die formatierte ISBN</param>
-    Public Sub New(ByVal FormatedIsbn As String, Optional ByVal IsbnType As ISBNType = ISBNType.ISBN10, Optional ByVal Stricticity As Boolean = False)
+    Public Sub New(ByVal FormatedIsbn As String, Optional ByVal IsbnType As ISBNType = ISBNType.ISBN10, Optional ByVal Strictness As Boolean = False)
 
         ' Strict must be set before GroupNumber is assigned, since the setter reads it at that
         ' moment.
-        Strict = Stricticity
+        Strict = Strictness
         If Strict Then
             Try
                 ' If loading the group table fails, the error is ignored and the list stays empty,
                 ' so under Strict every group number is then rejected.
-                Dim lIBNDatei As DataTable = TxtParser.GetGroups()
-                For Each groupRow As DataRow In lIBNDatei.Rows
+                Dim groupTable As DataTable = TxtParser.GetGroups()
+                For Each groupRow As DataRow In groupTable.Rows
                     gl_GroupWhiteList.Add(groupRow.Item("Gruppennummer"))
                 Next
             Catch
@@ -414,9 +413,9 @@ Public Class ISBN
     ''' <param name="PublisherNumber">Angabe der Verlagsnummer</param>
     ''' <param name="TitleNumber">Angabe der Titelnummer</param>
     ''' <param name="CheckDigit">Angabe der Prüfziffer</param>
-    ''' <param name="Stricticity">Set, wenn die ISBN-13 im 'strengen Stil', reserviert für Gruppennummer, eingehalten werden muss</param>
-    Public Sub New(ByVal Prefix As String, ByVal GroupNumber As String, ByVal PublisherNumber As String, ByVal TitleNumber As String, ByVal CheckDigit As String, Optional ByVal IsbnType As ISBNType = ISBNType.ISBN13, Optional ByVal Stricticity As Boolean = False)
-        Strict = Stricticity
+    ''' <param name="Strictness">Set, wenn die ISBN-13 im 'strengen Stil', reserviert für Gruppennummer, eingehalten werden muss</param>
+    Public Sub New(ByVal Prefix As String, ByVal GroupNumber As String, ByVal PublisherNumber As String, ByVal TitleNumber As String, ByVal CheckDigit As String, Optional ByVal IsbnType As ISBNType = ISBNType.ISBN13, Optional ByVal Strictness As Boolean = False)
+        Strict = Strictness
         With Me
             If IsbnType = ISBNType.ISBN13 Then .Prefix = Prefix
             .Type = IsbnType
@@ -447,19 +446,19 @@ Public Class ISBN
             LastISBN.TitleNumber = LastTitleNumber
         End If
 
-        Dim LtitelNumberLength As Integer = LastISBN.TitleNumber.Length
+        Dim titleNumberLength As Integer = LastISBN.TitleNumber.Length
         Dim NextTitleNumber As Integer
         ' Title numbers have at most 7 digits, so they fit in an Integer.
         NextTitleNumber = CInt(LastISBN.TitleNumber)
         NextTitleNumber += 1
         Dim NextTitleNumberAsString As String = NextTitleNumber
-        If NextTitleNumberAsString.Length < LtitelNumberLength Then
+        If NextTitleNumberAsString.Length < titleNumberLength Then
             ' CInt dropped the leading zeros, so they are put back to keep the old title length.
             ' Example: "0099" becomes 100, padded with GetNullsString(4 - 1 - 3) = "0" to "0100".
-            LastISBN.TitleNumber = GetNullsString(LtitelNumberLength - 1 - NextTitleNumberAsString.Length) & NextTitleNumberAsString
+            LastISBN.TitleNumber = GetNullsString(titleNumberLength - 1 - NextTitleNumberAsString.Length) & NextTitleNumberAsString
             LastISBN = MakeValid(LastISBN)
             Return LastISBN
-        ElseIf NextTitleNumberAsString.Length > LtitelNumberLength Then
+        ElseIf NextTitleNumberAsString.Length > titleNumberLength Then
             Throw New Exception("Vorrat an Titelnummern erschöpft!")
         Else
             LastISBN.TitleNumber = NextTitleNumberAsString
