@@ -219,13 +219,13 @@ Public Class Form1
         myIsbnBox.GrNrTextBox.Text = TxtParser.GetGroups.Rows(GroupStripComboBox.SelectedIndex).Item("Gruppennummer").ToString
     End Sub
 
-    Private Sub IsbnBox1_OnTypeChanged(ByVal sender As Object, ByVal e As EventArgs) Handles myIsbnBox.OnTypeCanged
+    Private Sub myIsbnBox_OnTypeChanged(ByVal sender As Object, ByVal e As EventArgs) Handles myIsbnBox.OnTypeChanged
         If myIsbnBox.Type = ISBNType.ISBN10 Then
             'in ComboBox Typ ändern
             EanStripButton.Enabled = False
             ' The type combo lists ISBN13 first and ISBN10 second, so index 1 means ISBN10 and 0
-            ' means ISBN13. When the index changes, ToolStripComboBox1_Click assigns the same type
-            ' back to the box.
+            ' means ISBN13. When the index changes, TypeChooseComboBox_SelectedIndexChanged assigns
+            ' the same type back to the box.
             TypeChooseComboBox.SelectedIndex = 1
             ConvertStripButton.Enabled = True
         Else

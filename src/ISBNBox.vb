@@ -10,7 +10,7 @@ Public Class ISBNBox
     ''' <summary>
     ''' Wird ausgelöst, wenn der Typ der ISBN-Nummer geändert wurde.
     ''' </summary>
-    Public Event OnTypeCanged(ByVal sender As Object, ByVal e As EventArgs)
+    Public Event OnTypeChanged(ByVal sender As Object, ByVal e As EventArgs)
     ''' <summary>
     ''' Wird ausgelöst, wenn die Eingabe mit der Enter-Taste abgeschlossen wurde.
     ''' </summary>
@@ -37,7 +37,7 @@ Public Class ISBNBox
     ''' <summary>
     ''' Holds the prefix while the type is ISBN10.
     ''' </summary>
-    Private buf As String
+    Private keptPrefix As String
 #End Region
 
     Public Sub New()
@@ -75,7 +75,7 @@ Public Class ISBNBox
             ' Before the control is created, no event is raised; ISBNBox_Load raises it for
             ' ISBN10, so MeTypeChanged removes PreTextBox then.
             If Me.Created Then
-                RaiseEvent OnTypeCanged(Me, New EventArgs)
+                RaiseEvent OnTypeChanged(Me, New EventArgs)
             End If
 
         End Set
@@ -111,8 +111,8 @@ Public Class ISBNBox
                 PreTextBox.BackColor = Me.BackColor
             End If
             gl_DefaultPrefix = value
-            ' Under ISBN10 the prefix is kept in buf, as MeTypeChanged keeps it.
-            If Type = ISBNType.ISBN10 Then buf = value Else PreTextBox.Text = value
+            ' Under ISBN10 the prefix is kept in keptPrefix, as MeTypeChanged keeps it.
+            If Type = ISBNType.ISBN10 Then keptPrefix = value Else PreTextBox.Text = value
         End Set
     End Property
 
@@ -169,7 +169,7 @@ Public Class ISBNBox
             With value
                 ' The old title goes first and the new one last: without a title no number is
                 ' checked, so only the complete new number is, never a mix of old and new
-                ' parts. Type must be set next. Switching to ISBN13 writes buf into
+                ' parts. Type must be set next. Switching to ISBN13 writes keptPrefix into
                 ' PreTextBox, and the prefix line below overwrites it.
                 TtlTextBox.Text = ""
                 Type = .Type
@@ -272,7 +272,7 @@ Public Class ISBNBox
         GroupComboBox.SelectedIndex = groupRow
         ' Must run after SelectedIndex is set, because the group tooltip reads that index.
         AddTooltips()
-        If Type = ISBNType.ISBN10 Then RaiseEvent OnTypeCanged(Me, New EventArgs)
+        If Type = ISBNType.ISBN10 Then RaiseEvent OnTypeChanged(Me, New EventArgs)
         If DefaultPublisherNumber() <> "" Then
             Me.TtlTextBox.Focus()
         Else
@@ -283,9 +283,9 @@ Public Class ISBNBox
 
     Private Sub All_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
         'unterdrückt andere eingabe
-        If e.KeyCode < 48 OrElse e.KeyCode > 57 Then
-            If e.KeyCode < 96 OrElse e.KeyCode > 105 Then
-                If Not e.KeyCode = 8 Then
+        If e.KeyCode < Keys.D0 OrElse e.KeyCode > Keys.D9 Then
+            If e.KeyCode < Keys.NumPad0 OrElse e.KeyCode > Keys.NumPad9 Then
+                If Not e.KeyCode = Keys.Back Then
                     e.SuppressKeyPress = True
                 End If
             End If
@@ -400,15 +400,15 @@ Public Class ISBNBox
         GruppenmenuStrip.Close()
     End Sub
 
-    Private Sub MeTypeChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.OnTypeCanged
+    Private Sub MeTypeChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.OnTypeChanged
         If Type = ISBNType.ISBN10 Then
-            ' The prefix is kept in buf so it can be restored when switching back to ISBN13.
+            ' The prefix is kept in keptPrefix so it can be restored when switching back to ISBN13.
             ' Emptying it keeps it out of DigitCount.
-            buf = PreTextBox.Text
+            keptPrefix = PreTextBox.Text
             PreTextBox.Text = ""
             Me.Controls.Remove(Me.PreTextBox)
         Else
-            PreTextBox.Text = buf
+            PreTextBox.Text = keptPrefix
             Me.Controls.Add(Me.PreTextBox)
         End If
         ' Recolours the boxes for the new required length.
@@ -488,9 +488,9 @@ Public Class ISBNBox
     ''' Setzt alle Eingabefelder wieder auf Standard zurück.
     ''' </summary>
     Public Sub Clear()
-        If Type = ISBNType.ISBN10 Then buf = DefaultPrefix Else PreTextBox.Text = IIf(DefaultPrefix <> "", DefaultPrefix, "")
-        GrNrTextBox.Text = IIf(DefaultGroupNumber <> "", DefaultGroupNumber, "")
-        PubNrTextBox.Text = IIf(DefaultPublisherNumber <> "", DefaultPublisherNumber, "")
+        If Type = ISBNType.ISBN10 Then keptPrefix = DefaultPrefix Else PreTextBox.Text = DefaultPrefix
+        GrNrTextBox.Text = DefaultGroupNumber
+        PubNrTextBox.Text = DefaultPublisherNumber
         TtlTextBox.Text = ""
         CheckTextBox.Text = ""
         ' Focus goes to the first free field among publisher, group and prefix. The group only
