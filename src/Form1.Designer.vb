@@ -90,7 +90,7 @@ Partial Class Form1
         Me.HistoryLabel = New System.Windows.Forms.Label
         Me.AddToListBoxButton = New System.Windows.Forms.Button
         Me.myIsbnBox = New ISBN_Nummer_Projekt.ISBNBox
-        Me.AufWerkseinstellungenZurücksetzenbToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.AufWerkseinstellungenZurücksetzenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.MainMenu.SuspendLayout()
         CType(Me.EanPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.PictureBoxContextMenu.SuspendLayout()
@@ -265,7 +265,7 @@ Partial Class Form1
         '
         'OptionenToolStripMenuItem
         '
-        Me.OptionenToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.GruppennummernNurLautListeToolStripMenuItem, Me.WährendDerEingabePrüfenToolStripMenuItem, Me.PruefzifferAutomatischBerechnenToolStripMenuItem, Me.EnterTasteLöschtAlteNummerToolStripMenuItem, Me.AutomatischZurListeHinzuToolStripMenuItem, Me.AufWerkseinstellungenZurücksetzenbToolStripMenuItem})
+        Me.OptionenToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.GruppennummernNurLautListeToolStripMenuItem, Me.WährendDerEingabePrüfenToolStripMenuItem, Me.PruefzifferAutomatischBerechnenToolStripMenuItem, Me.EnterTasteLöschtAlteNummerToolStripMenuItem, Me.AutomatischZurListeHinzuToolStripMenuItem, Me.AufWerkseinstellungenZurücksetzenToolStripMenuItem})
         Me.OptionenToolStripMenuItem.Image = CType(resources.GetObject("OptionenToolStripMenuItem.Image"), System.Drawing.Image)
         Me.OptionenToolStripMenuItem.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.OptionenToolStripMenuItem.Name = "OptionenToolStripMenuItem"
@@ -666,11 +666,11 @@ Partial Class Form1
         Me.myIsbnBox.TabIndex = 9
         Me.myIsbnBox.Type = ISBN_Nummer_Projekt.ISBNType.ISBN13
         '
-        'AufWerkseinstellungenZurücksetzenbToolStripMenuItem
+        'AufWerkseinstellungenZurücksetzenToolStripMenuItem
         '
-        Me.AufWerkseinstellungenZurücksetzenbToolStripMenuItem.Name = "AufWerkseinstellungenZurücksetzenbToolStripMenuItem"
-        Me.AufWerkseinstellungenZurücksetzenbToolStripMenuItem.Size = New System.Drawing.Size(264, 22)
-        Me.AufWerkseinstellungenZurücksetzenbToolStripMenuItem.Text = "Auf Werkseinstellungen zurücksetzen"
+        Me.AufWerkseinstellungenZurücksetzenToolStripMenuItem.Name = "AufWerkseinstellungenZurücksetzenToolStripMenuItem"
+        Me.AufWerkseinstellungenZurücksetzenToolStripMenuItem.Size = New System.Drawing.Size(264, 22)
+        Me.AufWerkseinstellungenZurücksetzenToolStripMenuItem.Text = "Auf Werkseinstellungen zurücksetzen"
         '
         'Form1
         '
@@ -776,6 +776,6 @@ Partial Class Form1
     Friend WithEvents OverTakeButton As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents EinstellungenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents AufWerkseinstellungenZurücksetzenbToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AufWerkseinstellungenZurücksetzenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 
 End Class

@@ -147,7 +147,7 @@ Public Class Form1
     ''' <summary>
     ''' Only the two texts listed in the combo change the type; any other text is ignored.
     ''' </summary>
-    Private Sub ToolStripComboBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TypeChooseComboBox.SelectedIndexChanged
+    Private Sub TypeChooseComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TypeChooseComboBox.SelectedIndexChanged
         Dim item As String = TypeChooseComboBox.Text
         Select Case item
             Case "ISBN10"
@@ -417,7 +417,7 @@ Public Class Form1
             ' leaves the current value in the box.
             Dim GruppenNr As String = myIsbnBox.GrNrTextBox.Text
             myIsbnBox.DefaultGroupNumber = ""
-            myIsbnBox.GrNrTextBox.Text = (GruppenNr)
+            myIsbnBox.GrNrTextBox.Text = GruppenNr
         End If
     End Sub
 
@@ -504,7 +504,7 @@ Public Class Form1
     End Function
 
     Private Function AppendList(ByVal myXmlDoc As Xml.XmlDocument, ByVal ItemCollection As Collection) As System.Xml.XmlDocument
-        Dim P As New ProgressDialog
+        Dim myProgressDialog As New ProgressDialog
         'Stringvariable 
         Dim my_Isbn As String
         Dim myElement As System.Xml.XmlElement
@@ -520,9 +520,9 @@ Public Class Form1
         myXmlDoc.AppendChild(myXmlDoc.CreateElement("Isbn_Nummern"))
         If IsbnListBox.Items.Count >= 1 Then
             Me.Cursor = Cursors.WaitCursor
-            P.DialogProgressBar.Step = 1
-            P.DialogProgressBar.Maximum = IsbnListBox.Items.Count
-            P.Show()
+            myProgressDialog.DialogProgressBar.Step = 1
+            myProgressDialog.DialogProgressBar.Maximum = IsbnListBox.Items.Count
+            myProgressDialog.Show()
             'RootNode bestimmen
             myRoot = myXmlDoc.DocumentElement
 
@@ -533,12 +533,12 @@ Public Class Form1
                 'Attribut Dateinamen setzen - Erweiterung aus Settings.
                 myElement.SetAttribute("BarcodeImage", my_Isbn & My.Settings.StandardErweiterung)
 
-                P.ProgressLabel.Text = "Xml geschrieben."
+                myProgressDialog.ProgressLabel.Text = "Xml geschrieben."
 
                 If My.Settings.EAN_Bild_mit_Xml_speichern Then
                     myIsbn13 = FromParse(my_Isbn, DetermineType(my_Isbn))
                     my_Ean = New Ean13Barcode2005.Ean13
-                    P.ProgressLabel.Text = ""
+                    myProgressDialog.ProgressLabel.Text = ""
 
                     With my_Ean
                         .CountryCode = myIsbn13.Prefix
@@ -567,20 +567,20 @@ Public Class Form1
                             saveImage.Save(my_Isbn & My.Settings.StandardErweiterung, my_ImgFormat)
                         End Using
                         'progessbar display
-                        P.ProgressLabel.Text = "Bild gespeichert: " & my_Isbn & My.Settings.StandardErweiterung
+                        myProgressDialog.ProgressLabel.Text = "Bild gespeichert: " & my_Isbn & My.Settings.StandardErweiterung
                     Else
-                        P.ProgressLabel.Text = "Übersprungen - Datei existiert bereits: " & my_Isbn & My.Settings.StandardErweiterung
+                        myProgressDialog.ProgressLabel.Text = "Übersprungen - Datei existiert bereits: " & my_Isbn & My.Settings.StandardErweiterung
                     End If
-                    P.Refresh()
+                    myProgressDialog.Refresh()
                 End If
 
-                P.DialogProgressBar.Increment(1)
+                myProgressDialog.DialogProgressBar.Increment(1)
                 Me.Refresh()
-                P.Refresh()
-                P.ProgressLabel.Text = "Xml wird geschrieben."
-                P.Refresh()
+                myProgressDialog.Refresh()
+                myProgressDialog.ProgressLabel.Text = "Xml wird geschrieben."
+                myProgressDialog.Refresh()
                 myRoot.AppendChild(myElement)
-                P.ProgressLabel.Text = "Xml geschrieben."
+                myProgressDialog.ProgressLabel.Text = "Xml geschrieben."
             Next
         End If
         Me.Cursor = Cursors.Arrow
@@ -784,7 +784,7 @@ Public Class Form1
     End Sub
 
  
-    Private Sub AufWerkseinstellungenZurücksetzenbToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AufWerkseinstellungenZurücksetzenbToolStripMenuItem.Click
+    Private Sub AufWerkseinstellungenZurücksetzenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AufWerkseinstellungenZurücksetzenToolStripMenuItem.Click
         Dim result As DialogResult = MessageBox.Show("Wollen Sie wirklich die aktuellen Einstellungen verwefen" & Chr(13) & Chr(10) & _
         "und das Programm auf Werkseinstellung zurücksetzen?", "Zurücksetzen:", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If result = Windows.Forms.DialogResult.Yes Then

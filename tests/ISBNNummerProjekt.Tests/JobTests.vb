@@ -309,7 +309,7 @@ Public Class JobTests
         Form.AddButton.PerformClick()
         Assert.Equal("978-6-16-148411-8", Form.myIsbnBox.MomentaryISBN)
 
-        Says(AddressOf Form.AufWerkseinstellungenZurücksetzenbToolStripMenuItem.PerformClick, DialogResult.Yes)
+        Says(AddressOf Form.AufWerkseinstellungenZurücksetzenToolStripMenuItem.PerformClick, DialogResult.Yes)
         Assert.True(Form.WährendDerEingabePrüfenToolStripMenuItem.Checked)
         Assert.True(ISBN_Nummer_Projekt.My.Settings.Pruefung_waehrend_Eingabe)
         Form.myIsbnBox.CheckTextBox.Text = "6"
@@ -390,7 +390,7 @@ Public Class JobTests
         Form.NewButton.PerformClick()
         Assert.Equal("979-3-17--", Form.myIsbnBox.MomentaryISBN)
 
-        Says(AddressOf Form.AufWerkseinstellungenZurücksetzenbToolStripMenuItem.PerformClick, DialogResult.Yes)
+        Says(AddressOf Form.AufWerkseinstellungenZurücksetzenToolStripMenuItem.PerformClick, DialogResult.Yes)
         Form.NewButton.PerformClick()
         Assert.Equal("978-3---", Form.myIsbnBox.MomentaryISBN)
     End Sub
