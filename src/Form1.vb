@@ -84,8 +84,6 @@ Public Class Form1
             ' Matching is on the exact runtime type. FormatException has its own caption; every
             ' other exception type shows the general one.
             Select Case ex.GetType
-                Case GetType(System.Exception)
-                MessageBox.Show(ex.Message, "Nächste Nummer kann nicht ermittelt werden:", MessageBoxButtons.OK)
             Case GetType(System.FormatException)
                 MessageBox.Show(ex.Message, "ISBN unvollständig oder falsch:", MessageBoxButtons.OK)
             Case Else

@@ -211,8 +211,7 @@ Public Class ISBN
         Dim switch As Boolean = True
         For i As Integer = 1 To ISBNumber.Length
             ' Weights alternate 1, 3, 1, 3 from the first digit, since switch flips on every pass.
-            ' Example 978030640615: the weighted sum is 93, so the check
-            ' digit is (10 - 3) Mod 10 = 7.
+            ' Example 978030640615: the weighted sum is 93, so the check digit is (10 - 3) Mod 10 = 7.
             Wert += CInt(ISBNumber(i - 1).ToString()) * CInt(IIf(switch, 1, 3))
             switch = Not switch
         Next
